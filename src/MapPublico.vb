@@ -22,15 +22,16 @@ Public Class MapPublico
             MessageBox.Show("Os 2 campos devem estar preenchidos!")
         Else
 
-            ' Process.Start returns without waiting, so the pauses give the delete and then the
-            ' mapping time to finish before the next step runs.
-            Process.Start("cmd", "/c net use P: /delete /yes")
-            Thread.Sleep(200)
+            ' The delete and then the mapping finish before the next step runs.
+            Using delete = Process.Start("cmd", "/c net use P: /delete /yes")
+                delete.WaitForExit()
+            End Using
             ' Quotes keep a password containing spaces as one argument; the account is always
             ' taken from the dominio domain.
-            Process.Start("net", "use P: \\fileserver.example\Publico /user:dominio\" & user & " """ & pass & """")
-            Thread.Sleep(3000)
-            Process.Start("Explorer.exe", "P:")
+            Using map = Process.Start("net", "use P: \\fileserver.example\Publico /user:dominio\" & user & " """ & pass & """")
+                map.WaitForExit()
+            End Using
+            Process.Start("Explorer.exe", "P:").Dispose()
 
 
             Close()
@@ -62,11 +63,13 @@ Public Class MapPublico
                 Dim pass As String = txtPass.Text
 
 
-                Process.Start("cmd", "/c net use P: /delete /yes")
-                Thread.Sleep(200)
-                Process.Start("net", "use P: \\fileserver.example\Publico /user:dominio\" & user & " """ & pass & """")
-                Thread.Sleep(2000)
-                Process.Start("Explorer.exe", "P:")
+                Using delete = Process.Start("cmd", "/c net use P: /delete /yes")
+                    delete.WaitForExit()
+                End Using
+                Using map = Process.Start("net", "use P: \\fileserver.example\Publico /user:dominio\" & user & " """ & pass & """")
+                    map.WaitForExit()
+                End Using
+                Process.Start("Explorer.exe", "P:").Dispose()
 
                 Close()
 
@@ -88,11 +91,13 @@ Public Class MapPublico
                 Dim pass As String = txtPass.Text
 
 
-                Process.Start("cmd", "/c net use P: /delete /yes")
-                Thread.Sleep(200)
-                Process.Start("net", "use P: \\fileserver.example\Publico /user:dominio\" & user & " """ & pass & """")
-                Thread.Sleep(2000)
-                Process.Start("Explorer.exe", "P:")
+                Using delete = Process.Start("cmd", "/c net use P: /delete /yes")
+                    delete.WaitForExit()
+                End Using
+                Using map = Process.Start("net", "use P: \\fileserver.example\Publico /user:dominio\" & user & " """ & pass & """")
+                    map.WaitForExit()
+                End Using
+                Process.Start("Explorer.exe", "P:").Dispose()
 
                 Close()
 
