@@ -1,5 +1,3 @@
-Imports System.Threading
-
 Public Class MapPublico
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
