@@ -1,6 +1,6 @@
 Public Class MapPublico
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub MapPublico_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         txtUser.Width = 100
         txtUser.Height = 40
         txtPass.Width = 100
@@ -78,7 +78,7 @@ Public Class MapPublico
     ''' <summary>
     ''' Also handles txtPass, so Enter there connects; txtUser has its own handler.
     ''' </summary>
-    Private Sub Form1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress, txtPass.KeyPress
+    Private Sub MapPublico_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress, txtPass.KeyPress
         If e.KeyChar = ChrW(13) Then
 
             If txtUser.Text = "" Or txtPass.Text = "" Then
