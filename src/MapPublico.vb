@@ -51,7 +51,7 @@ Public Class MapPublico
 
         ' Enter was marked handled above, so it never reaches the text, but it still starts the
         ' connection here.
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
 
             If txtUser.Text = "" Or txtPass.Text = "" Then
                 MessageBox.Show("Os 2 campos devem estar preenchidos!")
@@ -79,7 +79,7 @@ Public Class MapPublico
     ''' Also handles txtPass, so Enter there connects; txtUser has its own handler.
     ''' </summary>
     Private Sub MapPublico_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress, txtPass.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
 
             If txtUser.Text = "" Or txtPass.Text = "" Then
                 MessageBox.Show("Os 2 campos devem estar preenchidos!")

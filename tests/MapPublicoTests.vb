@@ -66,7 +66,7 @@ Public Class MapPublicoTests
 
     <Fact>
     Public Sub UserField_TakesLettersDigitsBackspaceAndPeriodOnly()
-        For Each key In "aZ7." & ChrW(8)
+        For Each key In "aZ7." & ChrW(Keys.Back)
             Assert.False(Press(Field("txtUser"), key).Handled, "refused " & AscW(key))
         Next
         For Each key In "- "
@@ -105,7 +105,7 @@ Public Class MapPublicoTests
     <InlineData("txtPass")>
     Public Sub Enter_InEitherField_Connects(name As String)
         Fill("maria.silva", "senha secreta")
-        Press(Field(name), ChrW(13))
+        Press(Field(name), ChrW(Keys.Enter))
         Assert.True(form.IsDisposed)
         Assert.Equal({Publico, "dominiomaria.silva"}, Mapped())
     End Sub
